@@ -9,6 +9,8 @@ Imports System.Runtime.ExceptionServices
 ''' answers the modal dialogs the steps open.
 ''' </summary>
 Friend Module Driver
+    ''' <summary>The title MsgBox gives a message box when the program names none.</summary>
+    Public Const ProgramName As String = "PowerScheduler"
 
     ''' <summary>
     ''' Runs the program until the steps are done and the program has ended, and rethrows what
@@ -40,8 +42,9 @@ Friend Module Driver
                 GetType(mainwindow).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
             End Sub)
         program.SetApartmentState(Threading.ApartmentState.STA)
+        program.IsBackground = True
         program.Start()
-        Assert.True(program.Join(TimeSpan.FromMinutes(3)), "The program did not end.")
+        Assert.True(program.Join(TimeSpan.FromMinutes(1)), "The program did not end.")
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
         Return closedByProgram
     End Function
