@@ -13,19 +13,22 @@ Friend Module Driver
     Public Const ProgramName As String = "PowerScheduler"
 
     ''' <summary>
-    ''' Runs the program until the steps are done and the program has ended, and rethrows what
-    ''' the steps threw. Returns whether the main window was closed before the steps returned.
+    ''' Runs the program, and the steps once the clock's first tick has set up the idle controls,
+    ''' then ends it and rethrows what the steps threw. Returns whether the main window was closed
+    ''' before the steps returned. (Under Mono, a program that ends from inside a modal dialog
+    ''' closes its forms but keeps its message loop: that thread is left behind.)
     ''' </summary>
     Function RunProgram(steps As Action(Of mainwindow)) As Boolean
         Dim failure As Exception = Nothing
         Dim closedByProgram As Boolean
+        Dim finished As New Threading.ManualResetEventSlim
         Dim program As New Threading.Thread(
             Sub()
                 Dim starter As New Timer With {.Interval = 100}
                 AddHandler starter.Tick,
                     Sub()
                         Dim main = Power_Scheduler.My.MyProject.Forms.mainwindow
-                        If Not main.Visible Then Return
+                        If Not main.Visible Or main.cmdcancel.Enabled Then Return
                         starter.Stop()
                         main.BeginInvoke(New MethodInvoker(
                             Sub()
@@ -36,15 +39,22 @@ Friend Module Driver
                                 End Try
                                 closedByProgram = main.IsDisposed
                                 Application.Exit()
+                                finished.Set()
                             End Sub))
                     End Sub
                 starter.Start()
-                GetType(mainwindow).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
+                Try
+                    GetType(mainwindow).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                finished.Set()
             End Sub)
         program.SetApartmentState(Threading.ApartmentState.STA)
         program.IsBackground = True
         program.Start()
-        Assert.True(program.Join(TimeSpan.FromMinutes(1)), "The program did not end.")
+        Assert.True(finished.Wait(TimeSpan.FromMinutes(4)), "The steps did not finish.")
+        program.Join(TimeSpan.FromSeconds(5))
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
         Return closedByProgram
     End Function
@@ -91,6 +101,19 @@ Friend Module Driver
                                  entry.txtpassword.Text = password
                                  entry.cmdok.PerformClick()
                              End Sub)
+    End Function
+
+    ''' <summary>
+    ''' Types a password that the dialog with this title is to refuse and presses OK, dismisses the
+    ''' refusal, a message box with the given title, then closes the dialog. The reply holds the refusal.
+    ''' </summary>
+    Function EnterRefused(title As String, password As String, Optional refusalTitle As String = ProgramName) As Reply
+        Dim refusal = Answer(refusalTitle, Sub(box)
+                                               box.DialogResult = DialogResult.OK
+                                               Answer(title, Sub(dialog) dialog.Close())
+                                           End Sub)
+        EnterPassword(title, password)
+        Return refusal
     End Function
 
     ''' <summary>Lets the program's message loop run until the condition holds, for at most the given time.</summary>
