@@ -45,7 +45,7 @@ Partial Class mainwindow
         Me.Label8 = New System.Windows.Forms.Label()
         Me.lblminutes = New System.Windows.Forms.Label()
         Me.NotifyIcon = New System.Windows.Forms.NotifyIcon(Me.components)
-        Me.ContextMenuStrip = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.TrayMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.OpenPowerSchedulerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitPowerSchedulerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -54,7 +54,7 @@ Partial Class mainwindow
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.GroupBox1.SuspendLayout()
-        Me.ContextMenuStrip.SuspendLayout()
+        Me.TrayMenu.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -333,16 +333,16 @@ Partial Class mainwindow
         'NotifyIcon
         '
         Me.NotifyIcon.BalloonTipIcon = System.Windows.Forms.ToolTipIcon.Info
-        Me.NotifyIcon.ContextMenuStrip = Me.ContextMenuStrip
+        Me.NotifyIcon.ContextMenuStrip = Me.TrayMenu
         Me.NotifyIcon.Icon = CType(resources.GetObject("NotifyIcon.Icon"), System.Drawing.Icon)
         Me.NotifyIcon.Text = "Power Scheduler"
         Me.NotifyIcon.Visible = True
         '
-        'ContextMenuStrip
+        'TrayMenu
         '
-        Me.ContextMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenPowerSchedulerToolStripMenuItem, Me.ToolStripSeparator1, Me.ExitPowerSchedulerToolStripMenuItem})
-        Me.ContextMenuStrip.Name = "ContextMenuStrip"
-        Me.ContextMenuStrip.Size = New System.Drawing.Size(195, 54)
+        Me.TrayMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenPowerSchedulerToolStripMenuItem, Me.ToolStripSeparator1, Me.ExitPowerSchedulerToolStripMenuItem})
+        Me.TrayMenu.Name = "TrayMenu"
+        Me.TrayMenu.Size = New System.Drawing.Size(195, 54)
         '
         'OpenPowerSchedulerToolStripMenuItem
         '
@@ -432,7 +432,7 @@ Partial Class mainwindow
         Me.Text = "Power Scheduler"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
-        Me.ContextMenuStrip.ResumeLayout(False)
+        Me.TrayMenu.ResumeLayout(False)
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -462,7 +462,7 @@ Partial Class mainwindow
     Friend WithEvents lblpw As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents cmdAbout As System.Windows.Forms.Button
-    Friend WithEvents ContextMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TrayMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents OpenPowerSchedulerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitPowerSchedulerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator

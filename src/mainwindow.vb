@@ -244,9 +244,9 @@ Public Class mainwindow
         End If
     End Sub
 
-    Private Sub ContextMenuStrip_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContextMenuStrip.LostFocus
+    Private Sub TrayMenu_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrayMenu.LostFocus
         ' The tray menu takes focus back whenever it loses it.
-        ContextMenuStrip.Focus()
+        TrayMenu.Focus()
     End Sub
 
     Private Sub LinkLabel1_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
