@@ -1,6 +1,5 @@
 Public Class mainwindow
     Dim TimeStart As Boolean = False
-    Dim architecture As String
     Private Sub mainwindow_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Power Scheduler | ToolsPortal.example Exclusive"
         comsmode.Text = "Shutdown"
