@@ -16,7 +16,7 @@ Public Class mainwindow
         Me.NotifyIcon.ShowBalloonTip(5)
     End Sub
 
-    Private Sub Time_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
+    Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
         ' The Open menu item is offered only while the window is hidden.
         If Me.Visible = False Then
             OpenPowerSchedulerToolStripMenuItem.Enabled = True
@@ -58,38 +58,38 @@ Public Class mainwindow
                     ' nothing, but the schedule is still cleared.
                     Select Case comsmode.Text
                         Case "Shutdown"
-                            Dim startinfo2 As New ProcessStartInfo
-                            startinfo2.FileName = "shutdown.exe"
-                            startinfo2.Arguments = "-s -t 0"
-                            startinfo2.WindowStyle = ProcessWindowStyle.Hidden
-                            Process.Start(startinfo2)
+                            Dim startinfo As New ProcessStartInfo
+                            startinfo.FileName = "shutdown.exe"
+                            startinfo.Arguments = "-s -t 0"
+                            startinfo.WindowStyle = ProcessWindowStyle.Hidden
+                            Process.Start(startinfo)
                             TimeStart = False
                             cmdsettimer.Enabled = True
                             Me.ControlBox = True
                         Case "Restart"
-                            Dim startinfo1 As New ProcessStartInfo
-                            startinfo1.FileName = "shutdown.exe"
-                            startinfo1.Arguments = "-r -t 0"
-                            startinfo1.WindowStyle = ProcessWindowStyle.Hidden
-                            Process.Start(startinfo1)
+                            Dim startinfo As New ProcessStartInfo
+                            startinfo.FileName = "shutdown.exe"
+                            startinfo.Arguments = "-r -t 0"
+                            startinfo.WindowStyle = ProcessWindowStyle.Hidden
+                            Process.Start(startinfo)
                             TimeStart = False
                             cmdsettimer.Enabled = True
                             Me.ControlBox = True
                         Case "Hibernate"
-                            Dim startinfo3 As New ProcessStartInfo
-                            startinfo3.FileName = "shutdown.exe"
-                            startinfo3.Arguments = "-h"
-                            startinfo3.WindowStyle = ProcessWindowStyle.Hidden
-                            Process.Start(startinfo3)
+                            Dim startinfo As New ProcessStartInfo
+                            startinfo.FileName = "shutdown.exe"
+                            startinfo.Arguments = "-h"
+                            startinfo.WindowStyle = ProcessWindowStyle.Hidden
+                            Process.Start(startinfo)
                             TimeStart = False
                             cmdsettimer.Enabled = True
                             Me.ControlBox = True
                         Case "Lock User"
-                            Dim startinfo4 As New ProcessStartInfo
-                            startinfo4.FileName = "cmd.exe"
-                            startinfo4.Arguments = "/c rundll32.exe user32.dll, LockWorkStation"
-                            startinfo4.WindowStyle = ProcessWindowStyle.Hidden
-                            Process.Start(startinfo4)
+                            Dim startinfo As New ProcessStartInfo
+                            startinfo.FileName = "cmd.exe"
+                            startinfo.Arguments = "/c rundll32.exe user32.dll, LockWorkStation"
+                            startinfo.WindowStyle = ProcessWindowStyle.Hidden
+                            Process.Start(startinfo)
                             TimeStart = False
                             cmdsettimer.Enabled = True
                             Me.ControlBox = True
